@@ -4,7 +4,7 @@ Namespace Ch09Ex3
 '''</summary>
 <Global.System.Serializable(),  _
  Global.System.ComponentModel.DesignerCategoryAttribute("code")>  _
-Public Class dsCurrent
+Public Class DsCurrent
     Inherits System.Data.DataSet
     
     Private tabletblEmployees As tblEmployeesDataTable

@@ -77,6 +77,10 @@ namespace Ch09Ex3
 			base.Load += new EventHandler(this.frmMain_Load);
 			//This call is required by the Windows Form Designer.
 			InitializeComponent();
+
+			//Fill the datasets
+			this.daEmployees.Fill(this.DsCurrent1);
+			this.daPay.Fill(this.DsCurrent1);
 		}
 
 		internal virtual System.Windows.Forms.DataGrid dgEmployees
@@ -544,7 +548,7 @@ namespace Ch09Ex3
 			//dgPayroll
 			//
 			this.dgPayroll.CaptionText = "Payroll Information";
-			this.dgPayroll.DataMember = "tblEmployees.dsEmployeesPayroll";
+			this.dgPayroll.DataMember = "tblEmployees.tblEmployeestblPayroll";
 			this.dgPayroll.DataSource = this.DsCurrent1;
 			this.dgPayroll.HeaderForeColor = System.Drawing.SystemColors.ControlText;
 			this.dgPayroll.Location = new System.Drawing.Point(8, 192);
@@ -865,10 +869,6 @@ namespace Ch09Ex3
 			System.Windows.Forms.DataGridTableStyle TableStyle1 = new System.Windows.Forms.DataGridTableStyle();
 			System.Windows.Forms.DataGridTableStyle TableStyle2 = new System.Windows.Forms.DataGridTableStyle();
 
-			//Fill the datasets
-			this.daEmployees.Fill(this.DsCurrent1);
-			this.daPay.Fill(this.DsCurrent1);
-
 			//Add styles.
 			TableStyle1.AlternatingBackColor = System.Drawing.Color.Silver;
 			TableStyle1.ForeColor = System.Drawing.Color.Black;
@@ -931,7 +931,7 @@ namespace Ch09Ex3
 			int i;
 
 			//Get child rows of current row.
-			ChildRows = DsCurrent1.tblEmployees[dgEmployees.CurrentRowIndex].GetChildRows("tblEmployeestblPayroll");
+			ChildRows = ((DataRowView)BindingContext[DsCurrent1, "tblEmployees"].Current).Row.GetChildRows("tblEmployeestblPayroll");
 
 			lblTransactions.Text = (ChildRows.GetUpperBound(0) + 1).ToString();
 
