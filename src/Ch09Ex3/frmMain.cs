@@ -922,6 +922,8 @@ namespace Ch09Ex3
 			TableStyle2.GridColumnStyles[5].HeaderText = "Net Pay";
 			TableStyle2.GridColumnStyles[5].Alignment = HorizontalAlignment.Right;
 
+			//Update the totals when sorting brings another employee to the current row.
+			BindingContext[DsCurrent1, "tblEmployees"].CurrentChanged += new System.EventHandler(this.dgEmployees_CurrentCellChanged);
 
 		}
 
@@ -935,21 +937,21 @@ namespace Ch09Ex3
 
 			lblTransactions.Text = (ChildRows.GetUpperBound(0) + 1).ToString();
 
-			float TotalGross = 0;
-			float TotalWith = 0;
-			float TotalNet = 0;
-			float NumRows;
-			float AverageGross;
-			float AverageWith;
-			float AverageNet;
+			decimal TotalGross = 0;
+			decimal TotalWith = 0;
+			decimal TotalNet = 0;
+			decimal NumRows;
+			decimal AverageGross;
+			decimal AverageWith;
+			decimal AverageNet;
 
 			NumRows = ChildRows.GetUpperBound(0) + 1;
 
 			for (i = 0; i <= ChildRows.GetUpperBound(0); i++)
 			{
-				TotalGross = TotalGross + Convert.ToSingle(ChildRows[i]["fldGrossPay"]);
-				TotalWith = TotalWith + Convert.ToSingle(ChildRows[i]["fldWithholding"]);
-				TotalNet = TotalNet + Convert.ToSingle(ChildRows[i]["fldNetPay"]);
+				TotalGross = TotalGross + (ChildRows[i].IsNull("fldGrossPay") ? 0 : Convert.ToDecimal(ChildRows[i]["fldGrossPay"]));
+				TotalWith = TotalWith + (ChildRows[i].IsNull("fldWithholding") ? 0 : Convert.ToDecimal(ChildRows[i]["fldWithholding"]));
+				TotalNet = TotalNet + (ChildRows[i].IsNull("fldNetPay") ? 0 : Convert.ToDecimal(ChildRows[i]["fldNetPay"]));
 			}
 
 			//Format total labels.

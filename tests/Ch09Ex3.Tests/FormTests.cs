@@ -117,13 +117,26 @@ namespace Ch09Ex3
 		}
 
 		[Fact]
+		public void SummaryKeepsTheCentsOfLargeTotalsAndTakesAMissingAmountAsNone()
+		{
+			List<object[]> payroll = new List<object[]> { new object[] { 27, 3, 500.0, DBNull.Value, 500.0 } };
+			for (int row = 1; row <= 26; row++)
+				payroll.Add(new object[] { row, 7, 4000.37, 800.07, 3200.30 });
+			Show(Employees, payroll.ToArray());
+			Select(1);
+			Assert.Equal(new[] { "1", "$500.00", "$0.00", "$500.00" }, new List<string>(Summary()).GetRange(0, 4));
+			Select(0);
+			Assert.Equal(new[] { "26", "$104,009.62", "$20,801.82", "$83,207.80", "$4,000.37" }, new List<string>(Summary()).GetRange(0, 5));
+		}
+
+		[Fact]
 		public void SummaryFollowsTheSelectedRowAfterSorting()
 		{
 			Show(Employees, Payroll);
 			DataGrid employees = Grid("dgEmployees");
+			Select(1);
 			IBindingList list = (IBindingList)((CurrencyManager)employees.BindingContext[employees.DataSource, employees.DataMember]).List;
 			list.ApplySort(TypeDescriptor.GetProperties(list[0])["fldCity"], ListSortDirection.Ascending);
-			Select(1);
 			Assert.Equal("Ann Brown", employees[1, 1]);
 			Assert.Equal("0", Summary()[0]);
 			Select(0);
