@@ -40,8 +40,8 @@ namespace Ch09Ex3
 		private System.Windows.Forms.Label _lblAverageWithholding;
 		[AccessedThroughProperty("lblAverageGrossPay")]
 		private System.Windows.Forms.Label _lblAverageGrossPay;
-		[AccessedThroughProperty("Label1")]
-		private System.Windows.Forms.Label _Label1;
+		[AccessedThroughProperty("lblPromptAverage")]
+		private System.Windows.Forms.Label _lblPromptAverage;
 		[AccessedThroughProperty("lblPromptTotal")]
 		private System.Windows.Forms.Label _lblPromptTotal;
 		[AccessedThroughProperty("lblTransactions")]
@@ -259,17 +259,17 @@ namespace Ch09Ex3
 				}
 			}
 		}
-		internal virtual System.Windows.Forms.Label Label1
+		internal virtual System.Windows.Forms.Label lblPromptAverage
 		{
-			get { return _Label1; }
+			get { return _lblPromptAverage; }
 			[MethodImpl(MethodImplOptions.Synchronized)]
 			set
 			{
-				if (_Label1 != null)
+				if (_lblPromptAverage != null)
 				{
 				}
-				_Label1 = value;
-				if (_Label1 != null)
+				_lblPromptAverage = value;
+				if (_lblPromptAverage != null)
 				{
 				}
 			}
@@ -515,7 +515,7 @@ namespace Ch09Ex3
 			this.lblPromptNetPay = new System.Windows.Forms.Label();
 			this.btnExit = new System.Windows.Forms.Button();
 			this.lblPromptTotal = new System.Windows.Forms.Label();
-			this.Label1 = new System.Windows.Forms.Label();
+			this.lblPromptAverage = new System.Windows.Forms.Label();
 			this.lblAverageGrossPay = new System.Windows.Forms.Label();
 			this.lblAverageWithholding = new System.Windows.Forms.Label();
 			this.lblAverageNetPay = new System.Windows.Forms.Label();
@@ -666,16 +666,16 @@ namespace Ch09Ex3
 			this.lblPromptTotal.Text = "Total";
 			this.lblPromptTotal.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
 			//
-			//Label1
+			//lblPromptAverage
 			//
-			this.Label1.BackColor = System.Drawing.Color.White;
-			this.Label1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle;
-			this.Label1.Location = new System.Drawing.Point(336, 368);
-			this.Label1.Name = "Label1";
-			this.Label1.Size = new System.Drawing.Size(136, 20);
-			this.Label1.TabIndex = 6;
-			this.Label1.Text = "Average";
-			this.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
+			this.lblPromptAverage.BackColor = System.Drawing.Color.White;
+			this.lblPromptAverage.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle;
+			this.lblPromptAverage.Location = new System.Drawing.Point(336, 368);
+			this.lblPromptAverage.Name = "lblPromptAverage";
+			this.lblPromptAverage.Size = new System.Drawing.Size(136, 20);
+			this.lblPromptAverage.TabIndex = 6;
+			this.lblPromptAverage.Text = "Average";
+			this.lblPromptAverage.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
 			//
 			//lblAverageGrossPay
 			//
@@ -842,7 +842,7 @@ namespace Ch09Ex3
 			this.Controls.Add(this.lblAverageNetPay);
 			this.Controls.Add(this.lblAverageWithholding);
 			this.Controls.Add(this.lblAverageGrossPay);
-			this.Controls.Add(this.Label1);
+			this.Controls.Add(this.lblPromptAverage);
 			this.Controls.Add(this.lblPromptTotal);
 			this.Controls.Add(this.btnExit);
 			this.Controls.Add(this.lblPromptNetPay);
